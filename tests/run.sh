@@ -17,7 +17,7 @@ Xvfb $DISPLAY -nolisten tcp >/dev/null 2>&1 &
 xvfb=$!
 vsftpd "$PWD/vsftpd.conf" -oanon_root="$FTP_ROOT" -osecure_chroot_dir="$empty" &
 ftpd=$!
-trap 'kill $xvfb $ftpd 2>/dev/null; rm -rf "$FTP_ROOT" "$empty"' EXIT
+trap 'kill $xvfb $ftpd 2>/dev/null; wait; rm -rf "$FTP_ROOT" "$empty"' EXIT
 sleep 2
 kill -0 $xvfb $ftpd
-dotnet test kissftp2.Tests.vbproj
+dotnet test kissftp2.Tests.vbproj --logger "console;verbosity=normal"
