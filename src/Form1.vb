@@ -299,7 +299,7 @@ Public Class Form1
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         If Client.Connected Then
-            sendrecv("CWD" & vbNewLine)
+            sendrecv("CWD /" & vbNewLine)
         End If
     End Sub
 
@@ -314,7 +314,11 @@ Public Class Form1
         Dim temppath As String = Path.GetTempFileName & "pagehtm.htm"
         My.Computer.FileSystem.WriteAllText(temppath, filenamehtm, True)
         'open the webbriowser
-        System.Diagnostics.Process.Start(temppath)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            System.Diagnostics.Process.Start("xdg-open", temppath)
+        Else
+            System.Diagnostics.Process.Start(temppath)
+        End If
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
@@ -323,7 +327,7 @@ Public Class Form1
             openfile.Title = "Select file for immediate upload to server"
             If openfile.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 waiting = False
-                Dim ulfile() As String = openfile.FileName.Split("\")
+                Dim ulfile() As String = openfile.FileName.Split(Path.DirectorySeparatorChar)
                 filend = ulfile.Last
                 Dim ulread() As Byte = My.Computer.FileSystem.ReadAllBytes(openfile.FileName)
                 upsize = ulread.Length

@@ -56,8 +56,40 @@ Module Harness
         Loop While DateTime.Now < limit
     End Sub
 
+    'Answers the next modal dialog that a click opens: a timer finds its form while it is shown.
+    Sub WhenDialog(answer As Action(Of Form))
+        Dim timer As New Windows.Forms.Timer With {.Interval = 300}
+        AddHandler timer.Tick,
+            Sub()
+                For Each open As Form In Application.OpenForms
+                    If open.GetType().Name = "DialogForm" Then
+                        timer.Dispose()
+                        answer(open)
+                        Return
+                    End If
+                Next
+            End Sub
+        timer.Start()
+    End Sub
+
+    Function Descendants(parent As Control) As List(Of Control)
+        Dim found As New List(Of Control)
+        For Each child As Control In parent.Controls
+            found.Add(child)
+            found.AddRange(Descendants(child))
+        Next
+        Return found
+    End Function
+
+    'Types a path into the file dialog's "File name:" box and presses its accept button.
+    Sub ChooseFile(dialog As Form, file As String)
+        Dim label = Descendants(dialog).First(Function(c) TypeOf c Is Label AndAlso c.Text = "File name:")
+        Descendants(dialog).OfType(Of ComboBox).First(Function(c) c.Top = label.Top).Text = file
+        dialog.AcceptButton.PerformClick()
+    End Sub
+
     Function Status(form As Form) As String
-        Pump(1100) 'Timer1 sets Label1 each second
+        Pump(2000) 'Timer1 sets Label1 each second, after the timers that close the connection
         Return form.Controls("Label1").Text.Replace(vbNewLine, " ")
     End Function
 

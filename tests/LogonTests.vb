@@ -41,4 +41,20 @@ Public Class LogonTests
         End Using
     End Sub
 
+    <Fact>
+    Sub DisconnectQuits()
+        Using form = LogOn()
+            Assert.Contains("221", Click(form, "Button2"))
+            Assert.Equal("Server not connected", Status(form))
+        End Using
+    End Sub
+
+    <Fact>
+    Sub IdleSessionTimesOut()
+        Using form = LogOn()
+            WaitFor(form, "421", 40) 'idle_session_timeout in tests/vsftpd.conf, then Timer2
+            Assert.Equal("Server not connected", Status(form))
+        End Using
+    End Sub
+
 End Class
