@@ -37,15 +37,14 @@ Module Harness
         Return Log(form).Substring(before)
     End Function
 
-    'Pumps messages until the log holds the text, and returns the log.
-    Function WaitFor(form As Form, text As String, seconds As Integer) As String
+    'Pumps messages until the log holds the text.
+    Sub WaitFor(form As Form, text As String, seconds As Integer)
         Dim limit = DateTime.Now.AddSeconds(seconds)
         While Not Log(form).Contains(text) AndAlso DateTime.Now < limit
             Pump(50)
         End While
         Assert.Contains(text, Log(form))
-        Return Log(form)
-    End Function
+    End Sub
 
     Sub Pump(milliseconds As Integer)
         Dim limit = DateTime.Now.AddMilliseconds(milliseconds)
