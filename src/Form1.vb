@@ -44,7 +44,7 @@ Public Class Form1
                 connecttransfer()
                 sendrecv("TYPE A" & vbNewLine)
                 sendrecv("LIST" & vbNewLine)
-                If responsecode = "150" Then
+                If responsecode = "150" AndAlso TransferClient.Connected Then
                     TransferStream = TransferClient.GetStream()
                     ReDim data(4024)
                     Timer6.Enabled = True
@@ -62,15 +62,17 @@ Public Class Form1
             Dim bytes As Integer = TransferStream.Read(data, 0, data.Length)
             responseData = System.Text.Encoding.ASCII.GetString(data, 0, bytes)
             RichTextBox1.SelectionFont = New Font("verdana", 8, FontStyle.Regular)
-            RichTextBox1.SelectedText = responseData & vbNewLine
+            RichTextBox1.SelectedText = responseData
         End If
-        TransferClient.Close()
-        TransferStream.Close()
-        If Stream.DataAvailable Then
-            recvdisplay()
+        If TransferClient.Client.Poll(0, SelectMode.SelectRead) AndAlso Not TransferStream.DataAvailable Then 'the server has sent all and closed
+            TransferClient.Close()
+            TransferStream.Close()
+            If Stream.DataAvailable Then
+                recvdisplay()
+            End If
+            Timer6.Enabled = False
+            waiting = True
         End If
-        Timer6.Enabled = False
-        waiting = True
     End Sub
 
     Private Sub connecttransfer()
@@ -108,7 +110,7 @@ Public Class Form1
                 connecttransfer()
                 sendrecv("TYPE I" & vbNewLine)  'binary or image file transfere
                 sendrecv("RETR " & TextBox4.Text & vbNewLine)
-                If responsecode = "150" Then
+                If responsecode = "150" AndAlso TransferClient.Connected Then
                     filesize = CInt(responseData.Substring(responseData.IndexOf("(") + 1, (responseData.IndexOf(")") - responseData.IndexOf("(") - 7)))
                     RichTextBox1.SelectionFont = New Font("verdana", 10, FontStyle.Bold)
                     RichTextBox1.SelectionColor = Color.Green
@@ -142,7 +144,7 @@ Public Class Form1
             Next
             'This writes all of the data to a text file specified in filepath
             filepath = Path.Combine(TextBox5.Text, TextBox4.Text)
-            My.Computer.FileSystem.WriteAllBytes(filepath, adddata, True)
+            My.Computer.FileSystem.WriteAllBytes(filepath, adddata, subsize > bytes)
         End If
         If subsize = filesize Then
             TransferClient.Close()
@@ -171,6 +173,10 @@ Public Class Form1
         ReDim data(256)
         Dim bytes As Integer = Stream.Read(data, 0, data.Length)
         responseData = System.Text.Encoding.ASCII.GetString(data, 0, bytes)
+        Do Until bytes = 0 OrElse RegularExpressions.Regex.IsMatch(responseData, "(?m)^" & Strings.Left(responseData, 3) & " .*\n") 'the last line of a reply
+            bytes = Stream.Read(data, 0, data.Length)
+            responseData = responseData & System.Text.Encoding.ASCII.GetString(data, 0, bytes)
+        Loop
         RichTextBox1.SelectionFont = New Font("verdana", 12, FontStyle.Bold)
         RichTextBox1.SelectionColor = Color.Red
         responsecode = responseData.Substring(0, 3)
@@ -198,6 +204,7 @@ Public Class Form1
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If Client.Connected Then
             Button2_Click(Nothing, Nothing)
+            Timer4_Tick(Nothing, Nothing) 'closes the old connection now, before connect replaces it
         End If
         connect()
         If Client.Connected Then
@@ -339,7 +346,7 @@ Public Class Form1
                     connecttransfer()
                     sendrecv("TYPE I" & vbNewLine)  'binary or image file transfere
                     sendrecv("STOR " & filend & vbNewLine)
-                    If responsecode = "150" Then
+                    If responsecode = "150" AndAlso TransferClient.Connected Then
                         TransferStream = TransferClient.GetStream()
                         TransferStream.Write(ulread, 0, ulread.Length)
                         uptime = 0

@@ -10,10 +10,19 @@ Public Class FileTests
     <Fact>
     Sub ListShowsTheFiles()
         File.WriteAllText(Path.Combine(FtpRoot, "listed.txt"), "listed")
+        Dim names = Enumerable.Range(1, 60).Select(Function(n) "file-" & n & "-of-a-listing-longer-than-one-read.txt").ToList()
+        Dim folder = Directory.CreateDirectory(Path.Combine(FtpRoot, "long")).FullName
+        names.ForEach(Sub(name) File.WriteAllText(Path.Combine(folder, name), name))
         Using form = LogOn()
             Dim text = Click(form, "Button6")
             Assert.Matches("(?s)227.*TYPE   A.*200.*LIST.*150", text)
             WaitFor(form, "listed.txt", 10)
+            WaitFor(form, "226", 10)
+            form.Controls("TextBox6").Text = "long"
+            Click(form, "Button8")
+            Click(form, "Button6")
+            WaitFor(form, names.Last(), 20)
+            Assert.All(names, Sub(name) Assert.Contains(name & vbNewLine, Log(form)))
         End Using
     End Sub
 
@@ -22,6 +31,7 @@ Public Class FileTests
         Dim bytes(150000 - 1) As Byte
         Call New Random(1).NextBytes(bytes)
         File.WriteAllBytes(Path.Combine(FtpRoot, "big.bin"), bytes)
+        File.WriteAllText(Path.Combine(Local, "big.bin"), "an older file of the same name")
         Using form = LogOn()
             form.Controls("TextBox4").Text = "big.bin"
             form.Controls("TextBox5").Text = Local
