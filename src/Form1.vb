@@ -1,6 +1,6 @@
 Imports System.Net
 Imports System.Net.Sockets
-Imports System.text
+Imports System.Text
 Imports System.IO
 
 Public Class Form1
