@@ -317,9 +317,9 @@ Public Class Form1
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
-        Dim filenamehtm As String = My.Resources.pagehtm
+        Dim pagetext As String = My.Resources.pagehtm
         Dim temppath As String = Path.GetTempFileName & "pagehtm.htm"
-        My.Computer.FileSystem.WriteAllText(temppath, filenamehtm, True)
+        My.Computer.FileSystem.WriteAllText(temppath, pagetext, True)
         'open the webbriowser
         If Environment.OSVersion.Platform = PlatformID.Unix Then
             System.Diagnostics.Process.Start("xdg-open", temppath)
