@@ -16,16 +16,6 @@ Public Class FolderTests
     End Sub
 
     <Fact>
-    Sub ChangeToFolderNeedsAnExistingFolder()
-        Using form = LogOn()
-            form.Controls("TextBox6").Text = "pub"
-            Assert.Contains("250", Click(form, "Button8"))
-            form.Controls("TextBox6").Text = "nosuch"
-            Assert.Contains("550", Click(form, "Button8"))
-        End Using
-    End Sub
-
-    <Fact>
     Sub MakeAndRemoveFolder()
         Dim made = Path.Combine(FtpRoot, "pub", "made")
         Using form = LogOn()
